@@ -1,0 +1,15 @@
+Public Class AboutBox1
+
+    ''' <summary>
+    ''' Shows the program's title and version from the assembly information.
+    ''' </summary>
+    Private Sub AboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Text = "About " & My.Application.Info.Title
+        LabelTitle.Text = My.Application.Info.Title
+        LabelVersion.Text = "Version " & My.Application.Info.Version.ToString
+    End Sub
+
+    Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
+        Me.Close()
+    End Sub
+End Class
