@@ -64,11 +64,13 @@ Public Class Form1Tests
         Return file
     End Function
 
-    Private Sub Browse(ByVal answer As Action(Of Form))
-        Using New Replies(answer)
-            Main.Button1.PerformClick()
+    ' Clicks a button of the main window and answers the windows it opens; returns those seen.
+    Private Shared Function Click(ByVal button As Button, ByVal ParamArray answers() As Action(Of Form)) As List(Of Form)
+        Using replies As New Replies(answers)
+            button.PerformClick()
+            Return replies.Seen
         End Using
-    End Sub
+    End Function
 
     ' Converts one line through the form's own ProcessLine, with only the given columns ticked.
     Private Function Row(ByVal line As String, ByVal ParamArray ticked() As CheckBox) As String
@@ -113,16 +115,16 @@ Public Class Form1Tests
     <Fact>
     Public Sub Browse_AnExistingFileEnablesTheOptions_AndCancelClearsThePath()
         Dim file As String = Source("UPR1")
-        Browse(Choose(file))
+        Click(Main.Button1, Choose(file))
         Assert.Equal(file, Main.TextBox1.Text)
         Assert.True(Main.Panel1.Enabled)
-        Browse(Cancel)
+        Click(Main.Button1, Cancel)
         Assert.Equal("", Main.TextBox1.Text)
     End Sub
 
     <Fact>
     Public Sub Options_TickingAColumnEnablesItsBox()
-        Browse(Choose(Source("UPR1")))
+        Click(Main.Button1, Choose(Source("UPR1")))
         Main.chkDesc1.Checked = True
         Assert.True(Main.chkFont1.Checked)
         Assert.True(Main.cboFont1.Enabled)
@@ -138,12 +140,8 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub Convert_WritesTheHeaderAndARowForEachUprLine()
-        Browse(Choose(Source("PNO101|UPR250|WTA5|SLI3|UPC2001", "HEADER LINE", "PNO102|UPR399|SLI7|UPC2002")))
-        Dim replies As New Replies(Choose(Output), OK)
-        Using replies
-            Main.Button2.PerformClick()
-        End Using
-        Assert.Equal(2, replies.Seen.Count)
+        Click(Main.Button1, Choose(Source("PNO101|UPR250|WTA5|SLI3|UPC2001", "HEADER LINE", "PNO102|UPR399|SLI7|UPC2002")))
+        Assert.Equal(2, Click(Main.Button2, Choose(Output), OK).Count)
         ' The tare gets a "0" appended; a missing one is written as "0".
         Assert.Equal({"Cmd" & vbTab & "Plu_No" & vbTab & "UnitPrice" & vbTab & "Tare" & vbTab & "ShelfLife" & vbTab & "PosCode",
                       "A" & vbTab & "101" & vbTab & "250" & vbTab & "50" & vbTab & "3" & vbTab & "2001",
@@ -153,12 +151,8 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub Convert_CancelledSaveWritesNothing()
-        Browse(Choose(Source("PNO1|UPR2")))
-        Dim replies As New Replies(Choose(Output, Cancel), OK)
-        Using replies
-            Main.Button2.PerformClick()
-        End Using
-        Assert.Equal(1, replies.Seen.Count)
+        Click(Main.Button1, Choose(Source("PNO1|UPR2")))
+        Assert.Equal(1, Click(Main.Button2, Choose(Output, Cancel), OK).Count)
         Assert.False(System.IO.File.Exists(Output))
     End Sub
 
