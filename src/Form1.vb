@@ -15,7 +15,7 @@ Public Class Form1
                 TextBox1.Text = .FileName
             End If
         End With
-        If System.IO.File.Exists(TextBox1.Text) Then Panel1.Enabled = True
+        Panel1.Enabled = System.IO.File.Exists(TextBox1.Text)
 
     End Sub
     ''' <summary>
@@ -90,17 +90,20 @@ Public Class Form1
         myOutput.WriteLine(myLine)
 
 
-        Do While myInput.Peek <> -1
-            myLine = myInput.ReadLine()
-            ' Only lines containing "UPR" anywhere are converted; every other line is dropped from
-            ' the output.
-            If InStr(myLine, "UPR") > 0 Then
-                myOutput.WriteLine(ProcessLine(myLine))
-            End If
-        Loop
-
-        myOutput.Close()
-        myInput.Close()
+        ' The files are closed even when ProcessLine throws, so neither stays locked.
+        Try
+            Do While myInput.Peek <> -1
+                myLine = myInput.ReadLine()
+                ' Only lines containing "UPR" anywhere are converted; every other line is dropped from
+                ' the output.
+                If InStr(myLine, "UPR") > 0 Then
+                    myOutput.WriteLine(ProcessLine(myLine))
+                End If
+            Loop
+        Finally
+            myOutput.Close()
+            myInput.Close()
+        End Try
         MsgBox("Conversion Complete!")
     End Sub
 
@@ -220,6 +223,10 @@ Public Class Form1
                     myreturnString = myreturnString & "G" & vbTab
             End Select
             myreturnString = myreturnString & GetFieldValue("DN1", myArray) & vbTab
+        ElseIf chkDesc1.Checked = True Then
+            ' An empty description still writes its font and description columns, empty, so the
+            ' row keeps the header's columns.
+            myreturnString = myreturnString & vbTab & vbTab
         End If
         'Desc2
         If chkDesc2.Checked = True And Not Trim(GetFieldValue("DN2", myArray)) = "" Then
@@ -240,6 +247,8 @@ Public Class Form1
                     myreturnString = myreturnString & "G" & vbTab
             End Select
             myreturnString = myreturnString & GetFieldValue("DN2", myArray) & vbTab
+        ElseIf chkDesc2.Checked = True Then
+            myreturnString = myreturnString & vbTab & vbTab
         End If
         'Desc3
         If chkDesc3.Checked = True And Not Trim(GetFieldValue("DN3", myArray)) = "" Then
@@ -260,6 +269,8 @@ Public Class Form1
                     myreturnString = myreturnString & "G" & vbTab
             End Select
             myreturnString = myreturnString & GetFieldValue("DN3", myArray) & vbTab
+        ElseIf chkDesc3.Checked = True Then
+            myreturnString = myreturnString & vbTab & vbTab
         End If
         'Desc4
         If chkDesc4.Checked = True And Not Trim(GetFieldValue("DN4", myArray)) = "" Then
@@ -280,6 +291,8 @@ Public Class Form1
                     myreturnString = myreturnString & "G" & vbTab
             End Select
             myreturnString = myreturnString & GetFieldValue("DN4", myArray) & vbTab
+        ElseIf chkDesc4.Checked = True Then
+            myreturnString = myreturnString & vbTab & vbTab
         End If
 
 

@@ -113,13 +113,14 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub Browse_AnExistingFileEnablesTheOptions_AndCancelClearsThePath()
+    Public Sub Browse_AnExistingFileEnablesTheOptions_AndCancelClearsThePathAndDisablesThem()
         Dim file As String = Source("UPR1")
         Click(Main.Button1, Choose(file))
         Assert.Equal(file, Main.TextBox1.Text)
         Assert.True(Main.Panel1.Enabled)
         Click(Main.Button1, Cancel)
         Assert.Equal("", Main.TextBox1.Text)
+        Assert.False(Main.Panel1.Enabled)
     End Sub
 
     <Fact>
@@ -166,13 +167,13 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub Descriptions_FontSizeMapsToItsCode_AndAnEmptyDescriptionIsLeftOut()
+    Public Sub Descriptions_FontSizeMapsToItsCode_AndAnEmptyDescriptionKeepsItsTwoColumnsEmpty()
         Dim codes As New Dictionary(Of String, String) From {{"7", "2"}, {"6", "E"}, {"5", "I"}, {"4", "H"}, {"3", "1"}, {"2", "0"}, {"1", "G"}, {"9", ""}}
         For Each size As String In codes.Keys
             Main.cboFont1.Text = size
             Main.cboFont4.Text = size
             Dim font As String = If(codes(size) = "", "", vbTab & codes(size))
-            Assert.Equal("A" & font & vbTab & "Apple" & font & vbTab & "Pie",
+            Assert.Equal("A" & font & vbTab & "Apple" & vbTab & vbTab & vbTab & vbTab & font & vbTab & "Pie",
                          Row("UPR1|DN1Apple|DN2 |DN4Pie", Main.chkDesc1, Main.chkDesc2, Main.chkDesc3, Main.chkDesc4))
         Next
     End Sub
