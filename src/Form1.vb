@@ -308,15 +308,14 @@ Public Class Form1
     ''' case, so "pno123" with "PNO" gives "123". Returns an empty string when no field matches.
     ''' </summary>
     Private Function GetFieldValue(ByVal FieldID As String, ByVal myArray() As String) As String
-        Dim rowCounter As Integer = 0
         Dim fieldCounter As Integer = 0
         Dim LookFor As String
         Dim myreturnString As String = ""
 
-        For rowCounter = 0 To UBound(myArray)
-            LookFor = Strings.UCase(Strings.Left(myArray(rowCounter), Len(FieldID)))
+        For fieldCounter = 0 To UBound(myArray)
+            LookFor = Strings.UCase(Strings.Left(myArray(fieldCounter), Len(FieldID)))
             If LookFor = Strings.UCase(FieldID) Then
-                myreturnString = Mid(myArray(rowCounter), Len(FieldID) + 1)
+                myreturnString = Mid(myArray(fieldCounter), Len(FieldID) + 1)
                 Exit For
             End If
         Next
