@@ -15,7 +15,7 @@ Public Class Form1
                 TextBox1.Text = .FileName
             End If
         End With
-        Panel1.Enabled = System.IO.File.Exists(TextBox1.Text)
+        Panel1.Enabled = File.Exists(TextBox1.Text)
 
     End Sub
     ''' <summary>
